@@ -9,8 +9,11 @@ namespace WebFocusText2
 
 		public Global()
 		{
-			// Global calls InitializeComponent, which is not shown in this file.
 			InitializeComponent();
+		}
+
+		private void InitializeComponent()
+		{
 		}
 
 		/// <summary>

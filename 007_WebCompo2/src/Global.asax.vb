@@ -8,6 +8,11 @@ Partial Public Class [Global]
 
 #Region " Component Designer Generated Code "
 
+    'This call is required by the Component Designer.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+
+    End Sub
+
     ''' <summary>
     ''' ASP.NET may create and pool several instances of this class, so this constructor can run
     ''' many times; one-time setup belongs in Application_Start.

@@ -3,6 +3,11 @@ Partial Public Class [Global]
 
 #Region " Component Designer Generated Code "
 
+    'This call is required by the Component Designer.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+
+    End Sub
+
     ''' <summary>
     ''' ASP.NET pools HttpApplication instances, so this constructor can run several times per
     ''' application; one-time setup belongs in Application_Start.

@@ -8,6 +8,8 @@ namespace WebProp2
 {
 	public abstract partial class UsrFocusText : System.Web.UI.UserControl
 	{
+		private string _onFocus;
+		private string _onBlur;
 				
 		public UsrFocusText()
 		{

@@ -12,6 +12,9 @@ namespace WebProp2 {
             InitializeComponent();
         }
         
+        private void InitializeComponent() {
+        }
+        
         /// <summary>
         /// ASP.NET binds these handlers by their method names, so renaming one silently detaches
         /// it.

@@ -1,0 +1,21 @@
+Imports System.Net
+Imports System.Text
+Imports System.Text.RegularExpressions
+Imports Xunit
+
+Module Site
+    ' Pages come from ./serve; ./test sets WEB_BASE to the address it started.
+    ReadOnly Property Address As String
+        Get
+            Return If(Environment.GetEnvironmentVariable("WEB_BASE"), "http://127.0.0.1:8080")
+        End Get
+    End Property
+
+    Function Client() As WebClient
+        Return New WebClient With {.Encoding = Encoding.UTF8}
+    End Function
+
+    Function Hidden(page As String, name As String) As String
+        Return Regex.Match(page, "id=""" & name & """ value=""([^""]*)""").Groups(1).Value
+    End Function
+End Module
