@@ -14,17 +14,17 @@ namespace PageStandard
 		{
 			TextBox cmdCommit = new TextBox();
 			TextBox cmdCancel = new TextBox();
-			// Base controls are created first, so these two boxes are appended after whatever the
-			// base adds to the page.
+			// Base controls are created first, so these two boxes are appended to the page's server
+			// form, after whatever it holds.
 			base.CreateChildControls();
 			cmdCommit.Text = "確定";
 			// Fixed IDs let derived pages find these boxes with FindControl("cmdCommit") and
 			// FindControl("cmdCancel").
 			cmdCommit.ID = "cmdCommit";
-			Controls.Add(cmdCommit);
+			Form.Controls.Add(cmdCommit);
 			cmdCancel.Text = "取消";
 			cmdCancel.ID = "cmdCancel";
-			Controls.Add(cmdCancel);
+			Form.Controls.Add(cmdCancel);
 		}
 	}
 }

@@ -28,4 +28,59 @@ namespace CSharpTests
         public const string White = "onBlur=\"this.style.backgroundColor = &quot;white&quot;\"";
         public const string Yellow = "onFocus=\"this.style.backgroundColor = &quot;Yellow&quot;\"";
     }
+
+    public class AspCompoTests
+    {
+        [Fact]
+        public void ExampleRendersCaptionAndEncodedInput()
+        {
+            string page = Site.Get("/AspCompo/Example.aspx");
+            Assert.Contains("Name<INPUT name='Name' Value='Tom&#39;s &amp; Co'>", page);
+        }
+    }
+
+    public class PageStandardTests
+    {
+        [Fact]
+        public void BoxesRenderInsideTheServerForm()
+        {
+            string page = Site.Get("/PageStandard/Example.aspx");
+            int boxes = page.IndexOf("<input type=\"text\" value=\"確定\" name=\"cmdCommit\" id=\"cmdCommit\" /><input type=\"text\" value=\"取消\" name=\"cmdCancel\" id=\"cmdCancel\" />");
+            Assert.True(page.IndexOf("<form") < boxes && boxes < page.IndexOf("</form>"), page);
+        }
+    }
+
+    public class AspStandardTests
+    {
+        [Fact]
+        public void ExampleSetsActionCaptionAndValue()
+        {
+            string page = Site.Get("/AspStandard/Example.aspx");
+            Assert.Contains("action=\"Example.aspx\">\r\n<div>Name<div>\r\n<INPUT name=\"txtInput\" value=\"Taro\">", page);
+        }
+
+        [Fact]
+        public void DefaultsWhenNothingIsSet()
+        {
+            string page = Site.Render(new AspStandard.AspStandard());
+            Assert.Contains("action=\"\">\r\n<div>Label<div>\r\n<INPUT name=\"txtInput\" value=\"txtINPUT\">", page);
+        }
+    }
+
+    public class AspFocusTextTests
+    {
+        [Fact]
+        public void RendersDefaultScripts()
+        {
+            var box = new AspFocusText.AspFocusText { ID = "box" };
+            Assert.StartsWith("<input " + Site.Green + " " + Site.White + " type=\"text\"", Site.Render(box));
+        }
+
+        [Fact]
+        public void ReplacedOnFocusKeepsDefaultOnBlur()
+        {
+            var box = new AspFocusText.AspFocusText { ID = "box", onFocus = "this.style.backgroundColor = \"Yellow\"" };
+            Assert.StartsWith("<input " + Site.Yellow + " " + Site.White + " type=\"text\"", Site.Render(box));
+        }
+    }
 }

@@ -19,3 +19,11 @@ Module Site
         Return Regex.Match(page, "id=""" & name & """ value=""([^""]*)""").Groups(1).Value
     End Function
 End Module
+
+Public Class UsrCompoTests
+    <Fact>
+    Public Sub ExampleRendersCaptionAndBox()
+        Dim page = Client().DownloadString(Address & "/usrCompo/Example.aspx")
+        Assert.Contains("<span id=""usrCompo1_lblID"">Name</span><input type=""text"" value=""Taro"" name=""usrCompo1$txtInput"" id=""usrCompo1_txtInput"" name=""Name"" />", page)
+    End Sub
+End Class

@@ -1,0 +1,1 @@
+<%@ Page Language="c#" Inherits="AspStandard.AspStandard" action="Example.aspx" name="Name" INPUT="Taro" %>
