@@ -83,4 +83,36 @@ namespace CSharpTests
             Assert.StartsWith("<input " + Site.Yellow + " " + Site.White + " type=\"text\"", Site.Render(box));
         }
     }
+
+    public class WebFocusText2Tests
+    {
+        [Fact]
+        public void DefaultPageRendersBothBoxes()
+        {
+            string page = Site.Get("/WebFocusText2/default.aspx");
+            Assert.Contains("<input " + Site.Green + " " + Site.White + " type=\"text\" name=\"AspFocusText1\" id=\"AspFocusText1\" />", page);
+            Assert.Contains("<input " + Site.Yellow + " " + Site.White + " type=\"text\" name=\"AspFocusText2\" id=\"AspFocusText2\" />", page);
+        }
+    }
+
+    public class WebProp2Tests
+    {
+        [Fact]
+        public void PageRendersBothUserControls()
+        {
+            string page = Site.Get("/WebProp2/WebProp2.aspx");
+            Assert.Contains("<input " + Site.Green + " " + Site.White + " type=\"text\" name=\"UsrFocusText1$txtInput\" id=\"UsrFocusText1_txtInput\" />", page);
+            Assert.Contains("<input " + Site.Yellow + " onBlur=\"this.style.backgroundColor = &quot;Gray&quot;\" type=\"text\" name=\"UsrFocusText2$txtInput\"", page);
+        }
+
+        class Box : WebProp2.UsrFocusText { }
+
+        [Fact]
+        public void SetOnFocusReplacesDefaultWhileOnBlurKeepsIt()
+        {
+            var box = new Box { onFocus = "this.style.backgroundColor = \"Yellow\"" };
+            box.Controls.Add(new TextBox { ID = "txtInput" });
+            Assert.StartsWith("<input " + Site.Yellow + " " + Site.White + " type=\"text\"", Site.Render(box));
+        }
+    }
 }

@@ -1,0 +1,1 @@
+<%@ Application Language="c#" Codebehind="Global.asax.cs" Inherits="WebFocusText2.Global" %>

@@ -1,0 +1,1 @@
+<%@ Application Language="c#" Codebehind="global.cs" Inherits="WebProp2.Global" %>
